@@ -10,6 +10,8 @@ Module HelpModule
     Public sHelpCurrValu As Object
     Public sHelpColName As String
     Public sHelpRetuCol As String
+    ' Values that sHelpRSet binds as @p0, @p1, …; a case that needs none leaves it empty.
+    Public sHelpParm As Object() = {}
     ''' <summary>
     ''' memVar picks the lookup and its query, and chkval only affects CLINICCODE. The result is the
     ''' chosen code, or currValu when nothing is chosen.
@@ -29,6 +31,7 @@ Module HelpModule
         ' sHelpColWidth, sHelpQuery, sHelpOrder, sHelpColName and sHelpDescCol are not reset here.
         ' They keep the previous lookup's values until a case overwrites them.
         sHelpCol = 0 : sHelpRetuCol = retuCol : sHelpCond1 = "" : sHelpCond2 = "" : sHelpQuery2 = ""
+        sHelpParm = {}
         '==================== Initialising the HELP SQl Queries ======================================================================
         If sHelpExst = False Then
             memVarCapt = memVar
@@ -300,6 +303,17 @@ Module HelpModule
                     sHelpOrder = "itemdesc" : sHelpColName = "itemdesc"
                     sHelpRSet = sHelpQuery + "where " + sHelpCond1 + " " + sHelpCond2 + " order by " + sHelpOrder
 
+                Case "VOCHNO"
+                    sHelpCapt = "Find : Vouchers"
+                    sHelpExst = True
+                    sHelpColWidth = "20,20,50,"
+                    ' currValu carries the voucher type, not a code; it and the branch are bound
+                    ' as parameters.
+                    sHelpCol = 0 : sHelpDescCol = 1 : sHelpQuery = "select vochno,vochdate,corrcode from glmast "
+                    sHelpCond1 = "(iscancel is null or iscancel<=0) and vochtype=@p0 and brancode=@p1 " : sHelpCond2 = ""
+                    sHelpParm = {currValu, sBranCode}
+                    sHelpOrder = "vochno" : sHelpColName = "vochno"
+                    sHelpRSet = sHelpQuery + "where " + sHelpCond1 + " " + sHelpCond2 + " order by " + sHelpOrder
 
                 Case "SHARECODE"
                     sHelpCapt = "Find : Consultant Shares"

@@ -133,7 +133,7 @@ Public Class ICUpdtStatus
             .SelectionMode = DataGridViewSelectionMode.CellSelect
             .Columns!rowid.Width = 100
             .Columns!Date.Width = 100
-            .Columns!type.Width = 100
+            .Columns!Type.Width = 100
             .Columns!Number.Width = 100
             .Columns!In_Outward.Width = 100
             .Columns!PrtyName.Width = 100
@@ -146,8 +146,8 @@ Public Class ICUpdtStatus
         End With
         For Each row As DataGridViewRow In DataGridView1.Rows
             If row.IsNewRow Then : Continue For : End If
-            If IsDBNull(row.Cells("GPStatus").Value) Then Continue For
-            If Not UCase(Trim(row.Cells("GPStatus").Value)) > "OUTSTANDING" Then
+            If IsDBNull(row.Cells("Status").Value) Then Continue For
+            If Not UCase(Trim(row.Cells("Status").Value)) > "OUTSTANDING" Then
                 row.DefaultCellStyle.ForeColor = Color.Red
             Else
                 row.DefaultCellStyle.ForeColor = Color.Black
