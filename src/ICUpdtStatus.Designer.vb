@@ -25,6 +25,8 @@ Partial Class ICUpdtStatus
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ICUpdtStatus))
         Me.ToolStrip = New System.Windows.Forms.ToolStrip
         Me.cmdShowReport = New System.Windows.Forms.ToolStripButton
+        Me.cmdPrvw = New System.Windows.Forms.ToolStripButton
+        Me.cmdPrnt = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator
         Me.cmdExt = New System.Windows.Forms.ToolStripButton
         Me.PanelAcct = New System.Windows.Forms.Panel
@@ -53,7 +55,7 @@ Partial Class ICUpdtStatus
         '
         'ToolStrip
         '
-        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdShowReport, Me.ToolStripSeparator10, Me.cmdExt})
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.cmdShowReport, Me.cmdPrvw, Me.cmdPrnt, Me.ToolStripSeparator10, Me.cmdExt})
         Me.ToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip.Name = "ToolStrip"
         Me.ToolStrip.Size = New System.Drawing.Size(938, 38)
@@ -69,6 +71,24 @@ Partial Class ICUpdtStatus
         Me.cmdShowReport.Size = New System.Drawing.Size(40, 35)
         Me.cmdShowReport.Text = "&Show"
         Me.cmdShowReport.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'cmdPrvw
+        '
+        Me.cmdPrvw.Image = CType(resources.GetObject("cmdPrvw.Image"), System.Drawing.Image)
+        Me.cmdPrvw.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.cmdPrvw.Name = "cmdPrvw"
+        Me.cmdPrvw.Size = New System.Drawing.Size(52, 35)
+        Me.cmdPrvw.Text = "Pre&view"
+        Me.cmdPrvw.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        '
+        'cmdPrnt
+        '
+        Me.cmdPrnt.Image = CType(resources.GetObject("cmdPrnt.Image"), System.Drawing.Image)
+        Me.cmdPrnt.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.cmdPrnt.Name = "cmdPrnt"
+        Me.cmdPrnt.Size = New System.Drawing.Size(36, 35)
+        Me.cmdPrnt.Text = "&Print"
+        Me.cmdPrnt.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'ToolStripSeparator10
         '
@@ -305,6 +325,8 @@ Partial Class ICUpdtStatus
     End Sub
     Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents cmdShowReport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdPrvw As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdPrnt As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents cmdExt As System.Windows.Forms.ToolStripButton
     Friend WithEvents PanelAcct As System.Windows.Forms.Panel

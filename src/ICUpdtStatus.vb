@@ -160,11 +160,11 @@ Public Class ICUpdtStatus
         On Error GoTo 0
     End Sub
 
-    Private Sub cmdPrvw_Click(sender As Object, e As EventArgs)
+    Private Sub cmdPrvw_Click(sender As Object, e As EventArgs) Handles cmdPrvw.Click
         RefrPrnt(1)
     End Sub
 
-    Private Sub cmdPrnt_Click(sender As Object, e As EventArgs)
+    Private Sub cmdPrnt_Click(sender As Object, e As EventArgs) Handles cmdPrnt.Click
         RefrPrnt(2)
     End Sub
 

@@ -91,8 +91,8 @@ Public Class ICUpdtStatusupd
         ActiInit = vbEmpty
         CurRec = vbEmpty
         AddMode = vbEmpty
-        ' Every query on this screen filters on this voucher type.
-        vochtype.Text = "GP"
+        ' Every query on this screen filters on this voucher type: the caller's, else "GP".
+        If Len(Trim(vochtype.Text)) = 0 Then vochtype.Text = "GP"
         mCurrDate = Format(Date.Now, sDtFormatMMM).ToString
         Me.KeyPreview = True
 
