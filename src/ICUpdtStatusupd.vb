@@ -187,8 +187,8 @@ Public Class ICUpdtStatusupd
                 If rsReco.Rows.Count >= 1 Then
 
                     'Main Info
-                    isCancel.Visible = IIf(IsDBNull(rsReco.Rows(0)("iscancel")), _
-                                            False, IIf(rsReco.Rows(0)("iscancel") <= 0, False, True))
+                    isCancel.Visible = If(IsDBNull(rsReco.Rows(0)("iscancel")), _
+                                            False, If(rsReco.Rows(0)("iscancel") <= 0, False, True))
                     vochno.Text = IIf(IsDBNull(rsReco.Rows(0)("vochno")), "", rsReco.Rows(0)("vochno"))
                     vochdate.Value = Format(rsReco.Rows(0)("vochdate"), sDtFormatMMM).ToString
 

@@ -23,6 +23,7 @@ Module TestDb
                  (2,'GDN','000005','2026-12-06','C001','PO-16','other branch','O','Ali',1,0,0,null),
                  (1,'GP','000001','2026-12-07','V002','PO-17','pass one','I','Ali',1,0,0,null),
                  (1,'GP','000002','2026-12-08','C001','PO-18','pass two','O','Ali',1,0,0,null);
+                update glmast set gpassretuser='ali', returndate='03/12/2026 10:00' where vochtype='GDN' and vochno='000002';
                 insert into ictran (brancode,vochtype,vochno,tranno,locacode,itemcode,serialno,qty,rate,amount) values
                  (1,'GDN','000001',1,'01','IT01','SN1',2,1500,3000),(1,'GDN','000001',2,'01','IT02','',3,300,900),
                  (1,'GRN','000001',1,'01','IT02','',4,300,1200),(1,'GDN','000002',1,'01','IT01','SN9',1,1500,1500),
