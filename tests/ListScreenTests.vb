@@ -74,10 +74,7 @@ Public Class ListScreenTests
             frm.h_itemcdfm.PerformClick()
             Assert.Equal("IT02", frm.itemcdfm.Text)
 
-            OnModal(Of FindWind)(Sub(f)
-                                     f.FindText.Text = "Acme"
-                                     PressKey(f, Keys.Enter)
-                                 End Sub)
+            PickNext("Acme")
             Raise(frm.corrcode, "OnKeyDown", New KeyEventArgs(Keys.F2))
             Assert.Equal("C001", frm.corrcode.Text)
             frm.cmdShowReport.PerformClick()

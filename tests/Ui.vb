@@ -27,6 +27,14 @@ Module Ui
         tmr.Start()
     End Sub
 
+    ''' <summary>Has the next lookup dialog narrow its rows to text and pick the first with Enter.</summary>
+    Public Sub PickNext(ByVal text As String)
+        OnModal(Of FindWind)(Sub(f)
+                                 f.FindText.Text = text
+                                 PressKey(f, Keys.Enter)
+                             End Sub)
+    End Sub
+
     Public Function ShownRows(ByVal grid As DataGridView) As List(Of DataGridViewRow)
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).ToList()
     End Function

@@ -136,20 +136,14 @@ Public Class UpdateScreenTests
 
             ' The item picker button fills the code, the description and the footer.
             grid.CurrentCell = grid.Rows(2).Cells(4)
-            OnModal(Of FindWind)(Sub(f)
-                                     f.FindText.Text = "drill"
-                                     PressKey(f, Keys.Enter)
-                                 End Sub)
+            PickNext("drill")
             Raise(grid, "OnCellClick", New DataGridViewCellEventArgs(4, 2))
             Assert.Equal({"IT01", "Drill Machine", "Drill Machine", "1500"}, {grid.Rows(2).Cells(3).Value, grid.Rows(2).Cells(5).Value, upd.itemdesc.Text, upd.cost_price.Text})
 
             ' "?" typed in the code cell opens the picker too.
             grid.CurrentCell = grid.Rows(2).Cells(3)
             grid.Rows(2).Cells(3).Value = "?"
-            OnModal(Of FindWind)(Sub(f)
-                                     f.FindText.Text = "ladd"
-                                     PressKey(f, Keys.Enter)
-                                 End Sub)
+            PickNext("ladd")
             Raise(grid, "OnCellEndEdit", New DataGridViewCellEventArgs(3, 2))
             Assert.Equal({"IT02", "Ladder"}, {grid.Rows(2).Cells(3).Value, grid.Rows(2).Cells(5).Value})
 
@@ -162,10 +156,7 @@ Public Class UpdateScreenTests
             Assert.Equal("7.5", upd.tqty.Text)
 
             ' F2 in the party box opens the party picker.
-            OnModal(Of FindWind)(Sub(f)
-                                     f.FindText.Text = "best"
-                                     PressKey(f, Keys.Enter)
-                                 End Sub)
+            PickNext("best")
             Raise(upd.corrcode, "OnKeyDown", New KeyEventArgs(Keys.F2))
             Assert.Equal("V002", upd.corrcode.Text)
 
