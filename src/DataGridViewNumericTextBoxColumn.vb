@@ -1,37 +1,29 @@
 ''' <summary>
 ''' A text-box column whose editor takes digits only, and one decimal point where AllowDecimal is
-''' set.
+''' set. The filter hooks the grid's editor as it shows for a cell of this column (Mono's text-box
+''' cell brings its own editor whatever the cell's EditType says).
 ''' </summary>
 Public Class DataGridViewNumericTextBoxColumn
     Inherits DataGridViewTextBoxColumn
+    Private WithEvents mGrid As DataGridView
 
     Public Property AllowDecimal As Boolean
 
-    Public Sub New()
-        Me.CellTemplate = New DataGridViewNumericTextBoxCell
+    Protected Overrides Sub OnDataGridViewChanged()
+        MyBase.OnDataGridViewChanged()
+        mGrid = Me.DataGridView
     End Sub
-End Class
 
-Public Class DataGridViewNumericTextBoxCell
-    Inherits DataGridViewTextBoxCell
+    Private Sub mGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles mGrid.EditingControlShowing
+        RemoveHandler e.Control.KeyPress, AddressOf Editor_KeyPress
+        If mGrid.CurrentCell.OwningColumn Is Me Then AddHandler e.Control.KeyPress, AddressOf Editor_KeyPress
+    End Sub
 
-    Public Overrides ReadOnly Property EditType As Type
-        Get
-            Return GetType(DataGridViewNumericTextBoxEditingControl)
-        End Get
-    End Property
-End Class
-
-Public Class DataGridViewNumericTextBoxEditingControl
-    Inherits DataGridViewTextBoxEditingControl
-
-    Protected Overrides Sub OnKeyPress(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        Dim col As DataGridViewNumericTextBoxColumn = EditingControlDataGridView.Columns(EditingControlDataGridView.CurrentCell.ColumnIndex)
+    Private Sub Editor_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
         If Char.IsDigit(e.KeyChar) Or Char.IsControl(e.KeyChar) Then
-        ElseIf e.KeyChar = "."c And col.AllowDecimal And Not Me.Text.Contains(".") Then
+        ElseIf e.KeyChar = "."c And AllowDecimal And Not CType(sender, Control).Text.Contains(".") Then
         Else
             e.Handled = True
         End If
-        MyBase.OnKeyPress(e)
     End Sub
 End Class

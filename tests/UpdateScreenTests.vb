@@ -165,4 +165,23 @@ Public Class UpdateScreenTests
             Assert.Equal("5", upd.tqty.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub QuantityEditorTakesDigitsAndOneDecimalPoint()
+        TestDb.Reset()
+        Using upd = Open("GDN", "000001")
+            Dim grid = upd.DataGridView1
+            upd.cmdEdt.PerformClick()
+            grid.CurrentCell = grid.Rows(0).Cells(7)
+            grid.BeginEdit(True)
+            Dim editor As TextBox = grid.EditingControl
+            editor.Text = ""
+            For Each c In "12a.5.-x"
+                Dim e As New KeyPressEventArgs(c)
+                Raise(editor, "OnKeyPress", e)
+                If Not e.Handled Then editor.AppendText(c)
+            Next
+            Assert.Equal("12.5", editor.Text)
+        End Using
+    End Sub
 End Class
