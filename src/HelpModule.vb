@@ -308,10 +308,10 @@ Module HelpModule
                     sHelpExst = True
                     sHelpColWidth = "20,20,50,"
                     ' currValu carries the voucher type, not a code; it and the branch are bound
-                    ' as parameters.
+                    ' as parameters, and nothing picked then gives back "" so Find keeps its voucher.
                     sHelpCol = 0 : sHelpDescCol = 1 : sHelpQuery = "select vochno,vochdate,corrcode from glmast "
                     sHelpCond1 = "(iscancel is null or iscancel<=0) and vochtype=@p0 and brancode=@p1 " : sHelpCond2 = ""
-                    sHelpParm = {currValu, sBranCode}
+                    sHelpParm = {currValu, sBranCode} : currValu = ""
                     sHelpOrder = "vochno" : sHelpColName = "vochno"
                     sHelpRSet = sHelpQuery + "where " + sHelpCond1 + " " + sHelpCond2 + " order by " + sHelpOrder
 

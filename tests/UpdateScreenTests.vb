@@ -105,6 +105,11 @@ Public Class UpdateScreenTests
             upd.cmdFind.PerformClick()
             Assert.Equal({"000001", "000002", "000004"}, listed)
             Assert.Equal({"000004", "PO-15"}, {upd.vochno.Text, upd.refno.Text})
+
+            ' Closed without a pick, the voucher on screen stays.
+            OnModal(Of FindWind)(Sub(f) PressKey(f, Keys.Escape))
+            upd.cmdFind.PerformClick()
+            Assert.Equal({"000004", "PO-15"}, {upd.vochno.Text, upd.refno.Text})
         End Using
     End Sub
 
