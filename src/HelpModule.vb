@@ -330,7 +330,7 @@ Module HelpModule
         If sHelpExst = True Then
             ' ShowDialog blocks until the window closes, so sHelpSele and sHelpText are read only
             ' after the user has finished. Every query field must be set before this line.
-            helpFnd = New FindWind : helpFnd.ShowDialog()
+            helpFnd = New FindWind : helpFnd.ShowDialog() : helpFnd.Dispose()
         End If
         ' The first assignment is always overwritten. A pick returns sHelpText; anything else
         ' returns currValu unchanged. That covers a dialog closed without a pick and a field name

@@ -481,9 +481,7 @@ Public Class ICUpdtStatusupd
             Dim rsCode As DataTable = getdata(dsnCompType, dsnCompStr, mQuery)
             If rsCode.Rows.Count >= 1 Then
                 corrdesc.Text = IIf(IsDBNull(rsCode.Rows(0)("acctdesc")), "", rsCode.Rows(0)("acctdesc"))
-            End If
-        Else
-            If (Len(Trim(corrcode.Text)) <> 0) And AddMode >= 1 Then
+            ElseIf AddMode >= 1 Then
                 MsgBox("Invalid Code, Please re-enter correct one!", , Nothing)
                 corrcode.Focus()
             End If
@@ -917,7 +915,6 @@ Public Class ICUpdtStatusupd
                     Else
 
                         DataGridView1.CurrentRow.Cells(5).Value = IIf(IsDBNull(RsCode.Rows(0)("itemdesc")), "", RsCode.Rows(0)("itemdesc"))
-                        DataGridView1.CurrentRow.Cells(6).Value = IIf(IsDBNull(RsCode.Rows(0)("packsize")), 0, RsCode.Rows(0)("packsize"))
 
                         itemdesc.Text = DataGridView1.CurrentRow.Cells(5).Value
                         cost_price.Text = Val(RsCode.Rows(0)("cost_price"))
@@ -993,10 +990,8 @@ Public Class ICUpdtStatusupd
 
                     Dim RsCode As DataTable = getdata(dsnCompType, dsnCompStr, mQuery)
                     txtMessage.Text = " "
-                    ' Description and the next cell are cleared first, so an invalid code leaves
-                    ' no stale values.
+                    ' Description is cleared first, so an invalid code leaves no stale one.
                     DataGridView1.CurrentRow.Cells(5).Value = " "
-                    DataGridView1.CurrentRow.Cells(6).Value = 0
                     If RsCode.Rows.Count <= 0 Then
                         If Len(Trim(DataGridView1.CurrentRow.Cells(3).Value)) > 0 Then
                             txtMessage.Text = "Invalid Code, please enter a valid one!"
@@ -1010,7 +1005,6 @@ Public Class ICUpdtStatusupd
                     Else
 
                         DataGridView1.CurrentRow.Cells(5).Value = IIf(IsDBNull(RsCode.Rows(0)("ItemDesc")), "", RsCode.Rows(0)("ItemDesc"))
-                        DataGridView1.CurrentRow.Cells(6).Value = IIf(IsDBNull(RsCode.Rows(0)("packsize")), 0, RsCode.Rows(0)("packsize"))
 
                         itemdesc.Text = DataGridView1.CurrentRow.Cells(5).Value
                         cost_price.Text = Val(RsCode.Rows(0)("cost_price"))
