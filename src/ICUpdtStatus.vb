@@ -39,7 +39,7 @@ Public Class ICUpdtStatus
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
-    Private Sub GLTranlist_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ICUpdtStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Keeps the setup below from running more than once for this form instance.
         If ActiInit > 0 Then Exit Sub
         ActiInit = 1
@@ -67,12 +67,12 @@ Public Class ICUpdtStatus
         On Error GoTo 0
     End Sub
 
-    Private Sub h_acctcdfm_Click(sender As Object, e As EventArgs) Handles h_itemcdfm.Click
+    Private Sub h_itemcdfm_Click(sender As Object, e As EventArgs) Handles h_itemcdfm.Click
         itemcdfm.Text = HelpShow("itemcode", Me.Name, itemcdfm.Text, "itemcode", "")
         itemcdfm.Focus()
     End Sub
 
-    Private Sub acctcdfm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles itemcdfm.KeyDown
+    Private Sub itemcdfm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles itemcdfm.KeyDown
         If e.KeyCode = Keys.F2 Then
             itemcdfm.Text = HelpShow("itemcode", Me.Name, itemcdfm.Text, "itemcode", "")
             itemcdfm.Focus()
@@ -209,7 +209,7 @@ Public Class ICUpdtStatus
     End Sub
 
 
-    Private Sub GLTranlist_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+    Private Sub ICUpdtStatus_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -226,7 +226,7 @@ Public Class ICUpdtStatus
         On Error Resume Next
         Dim vochtp As String
         Dim vochno As String
-        Dim ShowRpt As ICUpdtStatusupd
+        Dim UpdtForm As ICUpdtStatusupd
         With DataGridView1
             vochtp = .Rows(e.RowIndex).Cells("type").Value
             vochno = .Rows(e.RowIndex).Cells("number").Value
@@ -234,8 +234,8 @@ Public Class ICUpdtStatus
         If Len(Trim(vochno)) Then
             ' sLinkDoc is set before the dialog opens.
             sLinkDoc = vochno
-            ShowRpt = New ICUpdtStatusupd
-            With ShowRpt
+            UpdtForm = New ICUpdtStatusupd
+            With UpdtForm
                 .vochtype.Text = vochtp
                 .vochno.Text = vochno
                 .ShowDialog()
@@ -255,7 +255,7 @@ Public Class ICUpdtStatus
 
     End Sub
 
-    Private Sub findbrand_SelectedIndexChanged(sender As Object, e As EventArgs) Handles gpasstype.SelectedIndexChanged
+    Private Sub gpasstype_SelectedIndexChanged(sender As Object, e As EventArgs) Handles gpasstype.SelectedIndexChanged
 
     End Sub
 

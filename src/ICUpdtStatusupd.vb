@@ -78,7 +78,7 @@ Public Class ICUpdtStatusupd
         Return handle
     End Function
 
-    Private Sub POUpdtPUR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ICUpdtStatusupd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = sMenudesc & " @ " & sCompName & " (" & sUserId & ") "
         ' sAccess holds one "1"/"0" flag per position: add, edit, delete, print. Mid is 1-based,
@@ -622,7 +622,7 @@ Public Class ICUpdtStatusupd
         Find_Now()
     End Sub
 
-    Private Sub POUpdtPUR_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub ICUpdtStatusupd_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
     End Sub
 
