@@ -18,7 +18,6 @@ Module HelpModule
     ''' </summary>
     Public Function HelpShow(ByVal memVar As String, ByVal progName As String, ByVal currValu As String, ByVal retuCol As String, Optional ByVal chkval As String = "") As String
         Dim helpFnd As FindWind
-        Dim memVarCapt As String
         ' The Case labels are all uppercase, so field names match whatever casing the caller uses.
         memVar = UCase(memVar)
         progName = UCase(progName)
@@ -34,8 +33,7 @@ Module HelpModule
         sHelpParm = {}
         '==================== Initialising the HELP SQl Queries ======================================================================
         If sHelpExst = False Then
-            memVarCapt = memVar
-            Select Case memVarCapt
+            Select Case memVar
                 Case "SMDISCCODE"
                     sHelpCapt = "Find : Discount Heads"
                     sHelpExst = True
@@ -332,9 +330,8 @@ Module HelpModule
             ' after the user has finished. Every query field must be set before this line.
             helpFnd = New FindWind : helpFnd.ShowDialog() : helpFnd.Dispose()
         End If
-        ' The first assignment is always overwritten. A pick returns sHelpText; anything else
-        ' returns currValu unchanged. That covers a dialog closed without a pick and a field name
-        ' with no matching case.
-        HelpShow = sHelpSele : If sHelpSele = True Then : HelpShow = sHelpText : Else : HelpShow = currValu : End If
+        ' A pick returns sHelpText; anything else returns currValu unchanged. That covers a dialog
+        ' closed without a pick and a field name with no matching case.
+        If sHelpSele = True Then : HelpShow = sHelpText : Else : HelpShow = currValu : End If
     End Function
 End Module

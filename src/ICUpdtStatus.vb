@@ -24,7 +24,7 @@ Public Class ICUpdtStatus
             Case Keys.Enter
                 ' Matching is on the exact type name, so a subclass with a different name keeps
                 ' the default Enter behaviour.
-                Select Case Me.ActiveControl.GetType().Name.Trim().ToString().ToUpper()
+                Select Case Me.ActiveControl.GetType().Name.Trim().ToUpper()
                     Case ("TextBox").ToUpper
                         SendKeys.Send("{tab}")
                         Return True
@@ -125,7 +125,6 @@ Public Class ICUpdtStatus
         mQuery += "order by a.vochdate,a.vochtype,a.vochno,b.itemcode "
 
 
-        dtTable = New DataTable("RptTable")
         dtTable = getdataseq(dsnCompType, dsnCompStr, mQuery)
         With DataGridView1
             .DataSource = dtTable.DefaultView

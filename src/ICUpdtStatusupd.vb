@@ -40,11 +40,11 @@ Public Class ICUpdtStatusupd
     ''' other keys and other controls go to the base handler.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        Dim KeyCode As Keys = CInt(msg.WParam.ToInt32)
+        Dim KeyCode As Keys = msg.WParam.ToInt32
         Dim handle As Boolean
         Select Case KeyCode
             Case Keys.Enter
-                Select Case Me.ActiveControl.GetType.Name.Trim.ToString.ToUpper
+                Select Case Me.ActiveControl.GetType.Name.Trim.ToUpper
                     Case "NumericUpDown".ToUpper
                         System.Windows.Forms.SendKeys.Send("{tab}")
                         handle = True
@@ -93,7 +93,7 @@ Public Class ICUpdtStatusupd
         AddMode = vbEmpty
         ' Every query on this screen filters on this voucher type: the caller's, else "GP".
         If Len(Trim(vochtype.Text)) = 0 Then vochtype.Text = "GP"
-        mCurrDate = Format(Date.Now, sDtFormatMMM).ToString
+        mCurrDate = Format(Date.Now, sDtFormatMMM)
         Me.KeyPreview = True
 
         vochdate.Format = DateTimePickerFormat.Custom
@@ -190,7 +190,7 @@ Public Class ICUpdtStatusupd
                     isCancel.Visible = If(IsDBNull(rsReco.Rows(0)("iscancel")), _
                                             False, If(rsReco.Rows(0)("iscancel") <= 0, False, True))
                     vochno.Text = IIf(IsDBNull(rsReco.Rows(0)("vochno")), "", rsReco.Rows(0)("vochno"))
-                    vochdate.Value = Format(rsReco.Rows(0)("vochdate"), sDtFormatMMM).ToString
+                    vochdate.Value = Format(rsReco.Rows(0)("vochdate"), sDtFormatMMM)
 
                     corrcode.Text = IIf(IsDBNull(rsReco.Rows(0)("corrcode")), "", rsReco.Rows(0)("corrcode"))
                     refno.Text = IIf(IsDBNull(rsReco.Rows(0)("refno")), "", rsReco.Rows(0)("refno"))
@@ -521,8 +521,7 @@ Public Class ICUpdtStatusupd
         mQuery = mQuery + "and a.brancode=" & sBranCode & " and a.vochtype='" & vochtype.Text & "' "
         mQuery = mQuery + "and a.vochno='" & SqlText(vochno.Text) & "' "
 
-        Dim RsReport As New DataTable("RptTable")
-        RsReport = getdata(dsnCompType, dsnCompStr, mQuery)
+        Dim RsReport As DataTable = getdata(dsnCompType, dsnCompStr, mQuery)
         ' An empty result restores the cursor and stops with a message.
         If RsReport.Rows.Count <= 0 Then
             Me.Cursor = Cursors.Default
@@ -581,7 +580,6 @@ Public Class ICUpdtStatusupd
         End If
         mFindQuery += "order by a.vochdate,a.vochno "
 
-        dtFindHelpData = New DataTable("FindHelpData")
         dtFindHelpData = getdata(dsnCompType, dsnCompStr, mFindQuery)
         ' Runs on every keystroke in either filter box, so each change issues a new query.
         FindGrid.DataSource = dtFindHelpData.DefaultView
@@ -633,7 +631,7 @@ Public Class ICUpdtStatusupd
     Private Sub BAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BAdd.Click
         On Error Resume Next
         With DataGridView1
-            .Rows.Add(New Object() {Val(DataGridView1.Rows.Count.ToString) + 1})
+            .Rows.Add(New Object() {DataGridView1.Rows.Count + 1})
             .Rows(.Rows.Count - 1).Cells(1).Value = "01"
         End With
         On Error GoTo 0

@@ -14,7 +14,7 @@ Public Class ShowCrystal
             Case Keys.Enter
                 ' This matches the exact type name, so controls derived from TextBox or ComboBox
                 ' keep normal Enter handling.
-                Select Case Me.ActiveControl.GetType.Name.Trim.ToString.ToUpper
+                Select Case Me.ActiveControl.GetType.Name.Trim.ToUpper
                     Case "TextBox".ToUpper
                         SendKeys.Send("{tab}")
                         ' Returning True swallows the Enter, so the control never receives it.
